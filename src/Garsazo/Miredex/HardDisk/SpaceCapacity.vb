@@ -6,7 +6,7 @@ Public Class SpaceCapacity
     'strAllDriveLetter   所有的正规盘符  所有の正規ド
     'strDiskSpace  磁盘空间 DAY , TIME , DRIVELETTER(Total),(Free),(%) + ","＋  全体, 空き容量 ,使用率と時間を返す
     '変数初始化
-    Sub 戻引数初期化(ByRef strAllDriveLetter, ByRef strDiskSpace)
+    Sub SpaceChk(ByRef strAllDriveLetter, ByRef strDiskSpace)
         Dim DriveMember
         Dim strDriveLetter = ""
         ' Values are in GB of 1073741824 bytes, e.g. 500107862016 bytes gives 465.76. The
