@@ -38,6 +38,9 @@ Public Class Form1Tests
         Assert.Equal("C(Free)", Grid(frm).Columns(3).ColumnName)
         Assert.Equal("39", Grid(frm).Rows(1)(3))
         frm.Close()
+        Dim prcMiredex As Process = Process.Start("mono", """" & GetType(Form1).Assembly.Location & """")
+        Assert.False(prcMiredex.WaitForExit(5000))
+        prcMiredex.Kill()
     End Sub
 
     <Fact>
