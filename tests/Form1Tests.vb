@@ -92,9 +92,6 @@ Public Class Form1Tests
     Sub ArrowsPageToMonthsThatHaveAFile()
         Dim frm As Form1 = Opened("DAY,TIME", "2026/12/01,09:00")
         File.WriteAllLines(MonthFile(Now.AddMonths(-1)), {"DAY,TIME", "2026/11/01,09:00", "2026/11/02,09:00"})
-        frm.Close()
-        frm = New Form1
-        frm.Show()
         Click(frm, "BtnLeft")
         Assert.Equal(2, Grid(frm).Rows.Count)
         Click(frm, "BtnLeft")
