@@ -173,7 +173,7 @@ Public Class Form1
             MsgBox("不正な行がありました。", , "エラー")
         End Try
 
-        ' An exception from any row stops the loop; rows already added still show.
+        ' An exception from any row stops the loop with a message; rows already added still show.
         Try
             Dim dsrow As DataRow  '行の宣言
             ' Starts at 1 to skip the header line.
@@ -183,6 +183,7 @@ Public Class Form1
                 MyDt.Rows.Add(dsrow)
             Next i
         Catch ex As Exception
+            MsgBox("不正な行がありました。", , "エラー")
         End Try
 
         Dgv.DataSource = MyDt

@@ -82,8 +82,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub RowLongerThanTheHeaderStopsTheRows()
+    Sub RowLongerThanTheHeaderStopsTheRowsWithAMessage()
+        ' The message box is modal; a timer ticking in its loop notes its title and closes it.
+        Dim strTitle As String = ""
+        Dim tmrMessage As New Timer With {.Interval = 100}
+        AddHandler tmrMessage.Tick, Sub()
+                                        For Each frmOpen As Form In Application.OpenForms
+                                            If frmOpen.Modal Then strTitle = frmOpen.Text : frmOpen.Close() : Exit For
+                                        Next
+                                    End Sub
+        tmrMessage.Start()
         Dim frm As Form1 = Opened("DAY,TIME", "2026/12/01,09:00", "2026/12/02,09:00,extra", "2026/12/03,09:00")
+        tmrMessage.Stop()
+        Assert.Equal("エラー", strTitle)
         Assert.Equal(1, Grid(frm).Rows.Count)
         frm.Close()
     End Sub

@@ -50,10 +50,10 @@ Public Class SpaceCapacity
 
                     strAllDriveLetter = "DAY,TIME," + strDriveLetter + "(Total)," + strDriveLetter + "(Free)," + strDriveLetter + "(%)"
                     '返回值2 
-                    strDiskSpace = CStr(lngTotalSize) + "," + CStr(lngFreeSpace) + "," + CStr(lngFreePer)
+                    strDiskSpace = lngTotalSize.ToString(Globalization.CultureInfo.InvariantCulture) + "," + lngFreeSpace.ToString(Globalization.CultureInfo.InvariantCulture) + "," + lngFreePer.ToString(Globalization.CultureInfo.InvariantCulture)
                 Else
                     strAllDriveLetter = strAllDriveLetter & "," & strDriveLetter & "(Total)," & strDriveLetter & "(Free)," & strDriveLetter & "(%)"
-                    strDiskSpace = strDiskSpace & "," & lngTotalSize & "," & lngFreeSpace & "," & lngFreePer
+                    strDiskSpace = strDiskSpace & "," & lngTotalSize.ToString(Globalization.CultureInfo.InvariantCulture) & "," & lngFreeSpace.ToString(Globalization.CultureInfo.InvariantCulture) & "," & lngFreePer.ToString(Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 ' intDriveCount is only ever compared with 1, so once it doubles after the first
