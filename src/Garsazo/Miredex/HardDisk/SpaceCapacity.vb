@@ -11,15 +11,15 @@ Public Class SpaceCapacity
         Dim strDriveLetter = ""
         ' Values are in GB of 1073741824 bytes, e.g. 500107862016 bytes gives 465.76. The
         ' percentage uses these rounded figures.
-        Dim lngTotalSize, lngFreeSpace, lngFreePer As Double
+        Dim dblTotalSize, dblFreeSpace, dblUsedPer As Double
 
         Dim intDriveType As Integer = 0
         Dim intDriveCount As Integer = 1
 
 
-        lngTotalSize = 0
-        lngFreeSpace = 0
-        lngFreePer = 0
+        dblTotalSize = 0
+        dblFreeSpace = 0
+        dblUsedPer = 0
 
         strAllDriveLetter = ""
         strDiskSpace = ""
@@ -38,11 +38,11 @@ Public Class SpaceCapacity
                 '驱动器名称
                 strDriveLetter = DriveMember.DriveLetter()
                 '驱动器总容量(GB单位) 2桁
-                lngTotalSize = FormatNumber((DriveMember.TotalSize / 1073741824), 2)
+                dblTotalSize = FormatNumber((DriveMember.TotalSize / 1073741824), 2)
                 '驱动器可用磁盘空间(GB单位) 2桁
-                lngFreeSpace = FormatNumber((DriveMember.FreeSpace / 1073741824), 2)
+                dblFreeSpace = FormatNumber((DriveMember.FreeSpace / 1073741824), 2)
                 'Driveの使用率％  2桁で返す
-                lngFreePer = FormatNumber(((lngTotalSize - lngFreeSpace) / lngTotalSize * 100), 2)
+                dblUsedPer = FormatNumber(((dblTotalSize - dblFreeSpace) / dblTotalSize * 100), 2)
 
                 If intDriveCount = 1 Then
                     '返回值
@@ -50,10 +50,10 @@ Public Class SpaceCapacity
 
                     strAllDriveLetter = "DAY,TIME," + strDriveLetter + "(Total)," + strDriveLetter + "(Free)," + strDriveLetter + "(%)"
                     '返回值2 
-                    strDiskSpace = lngTotalSize.ToString(Globalization.CultureInfo.InvariantCulture) + "," + lngFreeSpace.ToString(Globalization.CultureInfo.InvariantCulture) + "," + lngFreePer.ToString(Globalization.CultureInfo.InvariantCulture)
+                    strDiskSpace = dblTotalSize.ToString(Globalization.CultureInfo.InvariantCulture) + "," + dblFreeSpace.ToString(Globalization.CultureInfo.InvariantCulture) + "," + dblUsedPer.ToString(Globalization.CultureInfo.InvariantCulture)
                 Else
                     strAllDriveLetter = strAllDriveLetter & "," & strDriveLetter & "(Total)," & strDriveLetter & "(Free)," & strDriveLetter & "(%)"
-                    strDiskSpace = strDiskSpace & "," & lngTotalSize.ToString(Globalization.CultureInfo.InvariantCulture) & "," & lngFreeSpace.ToString(Globalization.CultureInfo.InvariantCulture) & "," & lngFreePer.ToString(Globalization.CultureInfo.InvariantCulture)
+                    strDiskSpace = strDiskSpace & "," & dblTotalSize.ToString(Globalization.CultureInfo.InvariantCulture) & "," & dblFreeSpace.ToString(Globalization.CultureInfo.InvariantCulture) & "," & dblUsedPer.ToString(Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 ' intDriveCount is only ever compared with 1, so once it doubles after the first
