@@ -54,40 +54,40 @@ Public Class Form1
 
     Private Sub BtnRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRight.Click
         Dim intMonth As Integer = 1
-        Dim strNewMonh As String
+        Dim strNewMonth As String
 
         ' The hidden label holds the month on display and is parsed back to a Date, so it must
         ' always hold a date string.
         Dim datOldMonth As Date = LblMonth.Text
 
         Dim strNewCsv As String = ""
-        strNewMonh = DateAdd(DateInterval.Month, intMonth, datOldMonth)
-        strNewCsv = Environment.MachineName & "_" & Year(strNewMonh) & Microsoft.VisualBasic.Mid(100 + Month(strNewMonh), 2) & ".csv"
+        strNewMonth = DateAdd(DateInterval.Month, intMonth, datOldMonth)
+        strNewCsv = Environment.MachineName & "_" & Year(strNewMonth) & Microsoft.VisualBasic.Mid(100 + Month(strNewMonth), 2) & ".csv"
         strFullPath = strPath & strNewCsv
 
         ' The label only moves when that month's file exists, so paging stops at months with no
         ' file.
         If File.Exists(strFullPath) Then
             DataBindCsv(strPath, strNewCsv, "")
-            LblMonth.Text = strNewMonh
+            LblMonth.Text = strNewMonth
         End If
 
     End Sub
 
     Private Sub BtnLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLeft.Click
         Dim intMonth As Integer = -1
-        Dim strNewMonh As String
+        Dim strNewMonth As String
 
         Dim datOldMonth As Date = LblMonth.Text
 
         Dim strNewCsv As String = ""
-        strNewMonh = DateAdd(DateInterval.Month, intMonth, datOldMonth)
-        strNewCsv = Environment.MachineName & "_" & Year(strNewMonh) & Microsoft.VisualBasic.Mid(100 + Month(strNewMonh), 2) & ".csv"
+        strNewMonth = DateAdd(DateInterval.Month, intMonth, datOldMonth)
+        strNewCsv = Environment.MachineName & "_" & Year(strNewMonth) & Microsoft.VisualBasic.Mid(100 + Month(strNewMonth), 2) & ".csv"
         strFullPath = strPath & strNewCsv
 
         If File.Exists(strFullPath) Then
             DataBindCsv(strPath, strNewCsv, "")
-            LblMonth.Text = strNewMonh
+            LblMonth.Text = strNewMonth
         End If
 
     End Sub
