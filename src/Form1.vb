@@ -112,7 +112,6 @@ Public Class Form1
 
         Dim i As Integer 'ForNext用
         Dim strAryFirstLine As String = ""  'csvから第一行を取得　
-        Dim intFileNumber As Integer = FreeFile() 'ファイル番号
         Dim strcsv() As String  'csv全行取得用
 
         Try
@@ -142,8 +141,6 @@ Public Class Form1
         AryLogicalDrivesColumnAll = Nothing
 
         Dim resultOne As Integer = 0
-
-        Dim currentLogicalDrives As Integer = 0
 
         If String.IsNullOrEmpty(strAllDriveLetter) = False Then
 
